@@ -787,6 +787,38 @@ Public Class PD
         Loop While A2 - A1 >= 0.00001
         Return An
     End Function
+
+    ''' <summary>
+    ''' Lines go at 1..NumRighe; index 0 stays unused.
+    ''' </summary>
+    Public Sub AggiungiRiga(ByRef T As Testo, ByVal Riga As String)
+        T.NumRighe = T.NumRighe + 1
+        ReDim Preserve T.d(T.NumRighe)
+        T.d(T.NumRighe) = Riga
+    End Sub
+
+    Public Function NumFormat(ByVal Maschera As String, ByVal Valore As Double) As String
+        ' The leading run of "#" and "." is the column: its length is the width and the "#" after
+        ' its "." are the decimals. The rest of the mask follows as it stands. The decimal mark
+        ' is always a dot, as in the data file.
+        Dim Colonna As String = Maschera.Substring(0, Len(Maschera) - Len(Maschera.TrimStart("#"c, "."c)))
+        Dim P As Short = InStr(Colonna, ".")
+        Dim Decimali As Short = IIf(P = 0, 0, Len(Colonna) - P)
+        NumFormat = Valore.ToString("F" & Decimali, Globalization.CultureInfo.InvariantCulture).PadLeft(Len(Colonna))
+        NumFormat = NumFormat & Mid(Maschera, Len(Colonna) + 1)
+    End Function
+
+    Public Sub SalvaOutput(ByVal T As Testo, ByVal NomeFile As String)
+        Dim NumFile As Integer
+        Dim i As Short
+
+        NumFile = FreeFile()
+        FileOpen(NumFile, NomeFile, OpenMode.Output)
+        For i = 1 To T.NumRighe
+            PrintLine(NumFile, T.d(i))
+        Next
+        FileClose(NumFile)
+    End Sub
 #End Region
 
 
