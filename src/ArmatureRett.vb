@@ -19,12 +19,12 @@ Public Class ArmatureRett
         ' empty text gives 0.
         DbSpiSup = Val(VirgPunt(DbSpiSupTxt.Text))
         ' Int rounds counts down to a whole number: 3.7 gives 3, -0.5 gives -1.
-        NbSup = Int(VirgPunt(NbSupTxt.Text))
+        NbSup = Int(Val(VirgPunt(NbSupTxt.Text)))
         DbSup = Val(VirgPunt(DbSupTxt.Text))
-        NbPar = Int(VirgPunt(NbParTxt.Text))
+        NbPar = Int(Val(VirgPunt(NbParTxt.Text)))
         DbPar = Val(VirgPunt(DbParTxt.Text))
         DbSpiInf = Val(VirgPunt(DbSpiInfTxt.Text))
-        NbInf = Int(VirgPunt(NbInfTxt.Text))
+        NbInf = Int(Val(VirgPunt(NbInfTxt.Text)))
         DbInf = Val(VirgPunt(DbInfTxt.Text))
 
         Assegna(PD.Armatura.DbSpiSup, DbSpiSup, DatiDaSalvare)

@@ -43,8 +43,8 @@ Partial Class CreaDominiFrm
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(219, 26)
         Me.Label1.TabIndex = 0
-        Me.Label1.Text = "Valori di N per i quali creare il dominio Mx, My" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "indicare N positivo se di tra" & _
-            "zione"
+        Me.Label1.Text = "Valori di N per i quali creare il dominio Mx, My" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "indicare N positivo se di com" & _
+            "pressione"
         '
         'Label2
         '

@@ -34,8 +34,8 @@ Public Class CreaDominiFrm
         Dim I As Short, NumRig As Integer, iRig As Integer, sN() As String
         NumRig = 0 : ReDim sN(NumRig)
         Dim ScalaSec As Single
-        Dim Ac(nTra, nCC) As Short 'Taglio all'inizio della campata
-        Dim Apc(nTra, nCC) As Short 'Taglio alla fine della campata
+        Dim Ac(nTra, nCC) As Single 'Taglio all'inizio della campata
+        Dim Apc(nTra, nCC) As Single 'Taglio alla fine della campata
         Dim x(0 To nTra) As Single
         Dim Xa As Single, X1 As Single
         Dim Ya As Single, Y1 As Single

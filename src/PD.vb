@@ -219,28 +219,32 @@ Public Class PD
         ' Fields are read in the order ScriviDati writes them. Input splits on commas and line
         ' ends, so the order must match, not the line layout.
         FileOpen(NumFile, FileInp, OpenMode.Input)
-        ' Sezione geometrica
-        Input(NumFile, TipoSez)
-        'Caratteristiche dei materiali
-        Input(NumFile, EpsC2)
-        Input(NumFile, EpsCu)
-        Input(NumFile, fcd)
-        Input(NumFile, fyd)
-        Input(NumFile, Es)
-        If TipoSez <> "R" Then Stop
-        Input(NumFile, Rett1.b)
-        Input(NumFile, Rett1.h)
-        Input(NumFile, Rett1.c)
-        Input(NumFile, Armatura.DbSpiSup)
-        Input(NumFile, Armatura.NbSup)
-        Input(NumFile, Armatura.DbSup)
-        Input(NumFile, Armatura.NbPar)
-        Input(NumFile, Armatura.DbPar)
-        Input(NumFile, Armatura.DbSpiInf)
-        Input(NumFile, Armatura.NbInf)
-        Input(NumFile, Armatura.DbInf)
+        Try
+            ' Sezione geometrica
+            Input(NumFile, TipoSez)
+            'Caratteristiche dei materiali
+            Input(NumFile, EpsC2)
+            Input(NumFile, EpsCu)
+            Input(NumFile, fcd)
+            Input(NumFile, fyd)
+            Input(NumFile, Es)
+            If TipoSez <> "R" Then Stop
+            Input(NumFile, Rett1.b)
+            Input(NumFile, Rett1.h)
+            Input(NumFile, Rett1.c)
+            Input(NumFile, Armatura.DbSpiSup)
+            Input(NumFile, Armatura.NbSup)
+            Input(NumFile, Armatura.DbSup)
+            Input(NumFile, Armatura.NbPar)
+            Input(NumFile, Armatura.DbPar)
+            Input(NumFile, Armatura.DbSpiInf)
+            Input(NumFile, Armatura.NbInf)
+            Input(NumFile, Armatura.DbInf)
 
-        FileClose(NumFile)
+        Finally
+            ' A field that cannot be read must not leave the file open.
+            FileClose(NumFile)
+        End Try
 
         DatiDaSalvare = False
 
@@ -349,14 +353,13 @@ Public Class PD
             Next
             For indC = 1 To NumCurv2
                 indF = indC + NumCurv1
-                ' Second range: every line passes through strain EpsC2 at y1 = Lx1/14, which is
-                ' 3/7 of the depth below the top, and the bottom fibre strain equals Curv.
-                ' Example: indC = 50 gives eps = 0 and a uniform strain of EpsC2. With the
-                ' defaults, 1.75 = EpsCu/EpsC2 and 3/7 = 1 - EpsC2/EpsCu. These factors are fixed
-                ' and do not read the material fields.
+                ' Second range: every line passes through strain EpsC2 at 1 - EpsC2/EpsCu of the
+                ' depth below the top (3/7, y1 = Lx1/14, with the defaults), and the bottom fibre
+                ' strain equals Curv. Example: indC = 50 gives eps = 0 and a uniform strain of
+                ' EpsC2.
                 Curv = EpsC2 * indC / (NumCurv2 * 1)
-                eps = 1.75 * (EpsC2 - Curv) / Lx1
-                Lambda = EpsC2 - eps * Lx1 / 14
+                eps = EpsCu / EpsC2 * (EpsC2 - Curv) / Lx1
+                Lambda = EpsC2 - eps * Lx1 * (EpsC2 / EpsCu - 1 / 2)
                 MN_Acc(Lambda, eps, ndxCar, Arm1, fyd, Na(indA, indF), Nca(indA, indF), Mya(indA, indF))
 
                 MN_Cls(Lambda, eps, NumCurv1, EleCls, fcd, Mxa(indA, indF), Mxc(indA, indF), Nc(indA, indF))

@@ -153,7 +153,12 @@ Public Class ProveLavori
         Assert.Equal({"16", "2", "14", "", "", "16", "3", "18"},
                      {A.DbSpiSupTxt.Text, A.NbSupTxt.Text, A.DbSupTxt.Text, A.NbParTxt.Text, A.DbParTxt.Text,
                       A.DbSpiInfTxt.Text, A.NbInfTxt.Text, A.DbInfTxt.Text})
-        A.Close()
+
+        ' A count that is not a number counts as no bars, as an empty box does.
+        A.NbSupTxt.Text = "due"
+        A.OkBtn.PerformClick()
+        Assert.True(A.IsDisposed)
+        Assert.Equal(0S, F.Armatura.NbSup)
     End Sub
 
     <Fact>
@@ -188,5 +193,19 @@ Public Class ProveLavori
                 Assert.Equal(36, Righe(i).Length)
             Next
         Next
+        ' Compression is positive, as the dialog tells the user.
+        Assert.EndsWith("indicare N positivo se di compressione", New CreaDominiFrm().Label1.Text)
+
+        ' The second strain range starts where the first ends (top fibre at eps cu) whatever the
+        ' material: concrete N (alfa = 0) grows from row 100 to row 101 by at most twice the step
+        ' from row 99 to row 100.
+        F.EpsCu = 0.003
+        F.FileDominio = IO.Path.GetTempFileName()
+        F.CalcolaDominio()
+        Righe = IO.File.ReadAllLines(F.FileDominio)
+        IO.File.Delete(F.FileDominio)
+        Dim Prima As Integer = Array.IndexOf(Righe, "      Mx acc      My acc       N acc      Mx cls      My cls       N cls") + 1
+        Dim Ncls = Function(i As Integer) Double.Parse(Righe(Prima + i).Substring(60, 12), Globalization.CultureInfo.InvariantCulture)
+        Assert.InRange(Ncls(101) - Ncls(100), 0, 2 * (Ncls(100) - Ncls(99)))
     End Sub
 End Class
