@@ -291,12 +291,12 @@ Public Class PD
         Const Maxcurv = NumCurv1 + NumCurv2
         Const NNx = 150
 
-        Dim Mxa(,) As Single
-        Dim Mxc(,) As Single
-        Dim Nc(,) As Single
-        Dim Nca(,) As Single
-        Dim Mya(,) As Single
-        Dim Na(,) As Single
+        Dim MxCls(,) As Single
+        Dim MyCls(,) As Single
+        Dim NCls(,) As Single
+        Dim MyAcc(,) As Single
+        Dim NAcc(,) As Single
+        Dim MxAcc(,) As Single
         Dim rigaD As String
         Dim Uscita As Testo
 
@@ -318,13 +318,13 @@ Public Class PD
         DefinisciBarre(Armatura, b, h, c, ndxCar, Arm1)
         ' Must hold indices 1 to NumCurv1, the strip count passed to MN_Cls.
         ReDim EleCls(100)
-        ReDim Na(Nalfa, Maxcurv)
-        ReDim Nc(Nalfa, Maxcurv)
-        ReDim Nca(Nalfa, Maxcurv)
+        ReDim MxAcc(Nalfa, Maxcurv)
+        ReDim NCls(Nalfa, Maxcurv)
+        ReDim MyAcc(Nalfa, Maxcurv)
 
-        ReDim Mya(Nalfa, Maxcurv)
-        ReDim Mxa(Nalfa, Maxcurv)
-        ReDim Mxc(Nalfa, Maxcurv)
+        ReDim NAcc(Nalfa, Maxcurv)
+        ReDim MxCls(Nalfa, Maxcurv)
+        ReDim MyCls(Nalfa, Maxcurv)
         For indA = 0 To Nalfa
             ' Nalfa + 1 angles from -PI/2 to 3PI/2 in steps of PI/50 (3.6 degrees). Index 25 is
             ' alfa = 0, 50 is PI/2, 75 is PI and 100 is 3PI/2.
@@ -334,7 +334,7 @@ Public Class PD
             ' definisco gli elementi di calcestruzzo
             DefinisciElementiCls(alfa, b, h, NumCurv1, EleCls, Lx1)
             ' calcolo con momento nullo (solo acciaio)
-            MN_Acc(-1, 0, ndxCar, Arm1, fyd, Na(indA, 0), Nca(indA, 0), Mya(indA, 0))
+            MN_Acc(-1, 0, ndxCar, Arm1, fyd, MxAcc(indA, 0), MyAcc(indA, 0), NAcc(indA, 0))
             ' scorro nelle curvature
             For indC = 1 To NumCurv1
                 ' First range: the top fibre (y1 = Lx1/2) is held at EpsCu and the neutral axis is
@@ -345,11 +345,9 @@ Public Class PD
                 eps = EpsCu / (Lx1 / 2 - Interc)
                 Lambda = -eps * Interc
 
-                MN_Acc(Lambda, eps, ndxCar, Arm1, fyd, Na(indA, indC), Nca(indA, indC), Mya(indA, indC))
+                MN_Acc(Lambda, eps, ndxCar, Arm1, fyd, MxAcc(indA, indC), MyAcc(indA, indC), NAcc(indA, indC))
 
-                ' The outputs land as Mxa = concrete Mx, Mxc = concrete My and Nc = concrete N.
-                ' The tables and the interpolation below rely on this mapping.
-                MN_Cls(Lambda, eps, NumCurv1, EleCls, fcd, Mxa(indA, indC), Mxc(indA, indC), Nc(indA, indC))
+                MN_Cls(Lambda, eps, NumCurv1, EleCls, fcd, MxCls(indA, indC), MyCls(indA, indC), NCls(indA, indC))
             Next
             For indC = 1 To NumCurv2
                 indF = indC + NumCurv1
@@ -360,9 +358,9 @@ Public Class PD
                 Curv = EpsC2 * indC / (NumCurv2 * 1)
                 eps = EpsCu / EpsC2 * (EpsC2 - Curv) / Lx1
                 Lambda = EpsC2 - eps * Lx1 * (EpsC2 / EpsCu - 1 / 2)
-                MN_Acc(Lambda, eps, ndxCar, Arm1, fyd, Na(indA, indF), Nca(indA, indF), Mya(indA, indF))
+                MN_Acc(Lambda, eps, ndxCar, Arm1, fyd, MxAcc(indA, indF), MyAcc(indA, indF), NAcc(indA, indF))
 
-                MN_Cls(Lambda, eps, NumCurv1, EleCls, fcd, Mxa(indA, indF), Mxc(indA, indF), Nc(indA, indF))
+                MN_Cls(Lambda, eps, NumCurv1, EleCls, fcd, MxCls(indA, indF), MyCls(indA, indF), NCls(indA, indF))
 
             Next
         Next
@@ -406,22 +404,22 @@ Public Class PD
         ' NumCurv1 equals Nalfa: 25 is alfa = 0 and 75 is alfa = PI.
         indC = NumCurv1 * 1 \ 4
         For indF = 0 To NNx
-            rigaD = NumFormat("########.###", Na(indC, indF) / 1000000)
-            rigaD = rigaD & NumFormat("########.###", Nca(indC, indF) / 1000000)
-            rigaD = rigaD & NumFormat("########.###", Mya(indC, indF) / 1000)
-            rigaD = rigaD & NumFormat("########.###", Mxa(indC, indF) / 1000000)
-            rigaD = rigaD & NumFormat("########.###", Mxc(indC, indF) / 1000000)
-            rigaD = rigaD & NumFormat("########.###", Nc(indC, indF) / 1000)
+            rigaD = NumFormat("########.###", MxAcc(indC, indF) / 1000000)
+            rigaD = rigaD & NumFormat("########.###", MyAcc(indC, indF) / 1000000)
+            rigaD = rigaD & NumFormat("########.###", NAcc(indC, indF) / 1000)
+            rigaD = rigaD & NumFormat("########.###", MxCls(indC, indF) / 1000000)
+            rigaD = rigaD & NumFormat("########.###", MyCls(indC, indF) / 1000000)
+            rigaD = rigaD & NumFormat("########.###", NCls(indC, indF) / 1000)
             AggiungiRiga(Uscita, rigaD)
         Next
         indC = NumCurv1 * 3 \ 4
         For indF = 0 To NNx
-            rigaD = NumFormat("########.###", Na(indC, indF) / 1000000)
-            rigaD = rigaD & NumFormat("########.###", Nca(indC, indF) / 1000000)
-            rigaD = rigaD & NumFormat("########.###", Mya(indC, indF) / 1000)
-            rigaD = rigaD & NumFormat("########.###", Mxa(indC, indF) / 1000000)
-            rigaD = rigaD & NumFormat("########.###", Mxc(indC, indF) / 1000000)
-            rigaD = rigaD & NumFormat("########.###", Nc(indC, indF) / 1000)
+            rigaD = NumFormat("########.###", MxAcc(indC, indF) / 1000000)
+            rigaD = rigaD & NumFormat("########.###", MyAcc(indC, indF) / 1000000)
+            rigaD = rigaD & NumFormat("########.###", NAcc(indC, indF) / 1000)
+            rigaD = rigaD & NumFormat("########.###", MxCls(indC, indF) / 1000000)
+            rigaD = rigaD & NumFormat("########.###", MyCls(indC, indF) / 1000000)
+            rigaD = rigaD & NumFormat("########.###", NCls(indC, indF) / 1000)
             AggiungiRiga(Uscita, rigaD)
         Next
 
@@ -434,22 +432,22 @@ Public Class PD
         ' Index 50 is alfa = PI/2 and index 100 is alfa = 3PI/2.
         indC = NumCurv1 \ 2
         For indF = 0 To NNx
-            rigaD = NumFormat("########.###", Na(indC, indF) / 1000000)
-            rigaD = rigaD & NumFormat("########.###", Nca(indC, indF) / 1000000)
-            rigaD = rigaD & NumFormat("########.###", Mya(indC, indF) / 1000)
-            rigaD = rigaD & NumFormat("########.###", Mxa(indC, indF) / 1000000)
-            rigaD = rigaD & NumFormat("########.###", Mxc(indC, indF) / 1000000)
-            rigaD = rigaD & NumFormat("########.###", Nc(indC, indF) / 1000)
+            rigaD = NumFormat("########.###", MxAcc(indC, indF) / 1000000)
+            rigaD = rigaD & NumFormat("########.###", MyAcc(indC, indF) / 1000000)
+            rigaD = rigaD & NumFormat("########.###", NAcc(indC, indF) / 1000)
+            rigaD = rigaD & NumFormat("########.###", MxCls(indC, indF) / 1000000)
+            rigaD = rigaD & NumFormat("########.###", MyCls(indC, indF) / 1000000)
+            rigaD = rigaD & NumFormat("########.###", NCls(indC, indF) / 1000)
             AggiungiRiga(Uscita, rigaD)
         Next
         indC = NumCurv1
         For indF = 0 To NNx
-            rigaD = NumFormat("########.###", Na(indC, indF) / 1000000)
-            rigaD = rigaD & NumFormat("########.###", Nca(indC, indF) / 1000000)
-            rigaD = rigaD & NumFormat("########.###", Mya(indC, indF) / 1000)
-            rigaD = rigaD & NumFormat("########.###", Mxa(indC, indF) / 1000000)
-            rigaD = rigaD & NumFormat("########.###", Mxc(indC, indF) / 1000000)
-            rigaD = rigaD & NumFormat("########.###", Nc(indC, indF) / 1000)
+            rigaD = NumFormat("########.###", MxAcc(indC, indF) / 1000000)
+            rigaD = rigaD & NumFormat("########.###", MyAcc(indC, indF) / 1000000)
+            rigaD = rigaD & NumFormat("########.###", NAcc(indC, indF) / 1000)
+            rigaD = rigaD & NumFormat("########.###", MxCls(indC, indF) / 1000000)
+            rigaD = rigaD & NumFormat("########.###", MyCls(indC, indF) / 1000000)
+            rigaD = rigaD & NumFormat("########.###", NCls(indC, indF) / 1000)
             AggiungiRiga(Uscita, rigaD)
         Next
 
@@ -462,10 +460,10 @@ Public Class PD
         For J = 1 To 3
             ' Nass is in kN and Ntra in N. Only Nass(1) to Nass(3) are used.
             Ntra = Nass(J) * 1000
-            ' Total N is concrete N (Nc) plus steel N (Mya). Column 0 (pure tension) and column
+            ' Total N is concrete N (NCls) plus steel N (NAcc). Column 0 (pure tension) and column
             ' NNx (uniform EpsC2), read at angle index 0, bound the axial force. An N outside them
             ' gives a zero Mx,My curve.
-            If (Ntra < Nc(0, 0) + Mya(0, 0)) Or (Ntra > Nc(0, NNx) + Mya(0, NNx)) Then
+            If (Ntra < NCls(0, 0) + NAcc(0, 0)) Or (Ntra > NCls(0, NNx) + NAcc(0, NNx)) Then
                 For indC = 0 To NumCurv1
                     Mxi(indC) = 0
                     Myi(indC) = 0
@@ -474,13 +472,13 @@ Public Class PD
                 For indC = 0 To NumCurv1
                     For indF = 1 To NNx
                         ' Takes the first column whose total N exceeds Ntra, so N must grow along
-                        ' the columns. Total Mx is Mxa + Na and total My is Mxc + Nca.
-                        If Ntra < Nc(indC, indF) + Mya(indC, indF) Then
+                        ' the columns. Total Mx is MxCls + MxAcc and total My is MyCls + MyAcc.
+                        If Ntra < NCls(indC, indF) + NAcc(indC, indF) Then
                             ' interpolo
-                            Mxi(indC) = ValInterpolato(Nc(indC, indF - 1) + Mya(indC, indF - 1), Mxa(indC, indF - 1) + Na(indC, indF - 1), _
-                                             Nc(indC, indF) + Mya(indC, indF), Mxa(indC, indF) + Na(indC, indF), Ntra)
-                            Myi(indC) = ValInterpolato(Nc(indC, indF - 1) + Mya(indC, indF - 1), Mxc(indC, indF - 1) + Nca(indC, indF - 1), _
-                                             Nc(indC, indF) + Mya(indC, indF), Mxc(indC, indF) + Nca(indC, indF), Ntra)
+                            Mxi(indC) = ValInterpolato(NCls(indC, indF - 1) + NAcc(indC, indF - 1), MxCls(indC, indF - 1) + MxAcc(indC, indF - 1), _
+                                             NCls(indC, indF) + NAcc(indC, indF), MxCls(indC, indF) + MxAcc(indC, indF), Ntra)
+                            Myi(indC) = ValInterpolato(NCls(indC, indF - 1) + NAcc(indC, indF - 1), MyCls(indC, indF - 1) + MyAcc(indC, indF - 1), _
+                                             NCls(indC, indF) + NAcc(indC, indF), MyCls(indC, indF) + MyAcc(indC, indF), Ntra)
                             Exit For
                         End If
                     Next
