@@ -312,10 +312,10 @@ Public Class PD
         c = Rett1.c
         Dim FileD As String
         FileD = FileDominio
-        Dim ndxCar, indA, indC, indF, J As Int16
-        ndxCar = 0
+        Dim nBarre, indA, indC, indF, J As Int16
+        nBarre = 0
         ReDim Arm1(0)
-        DefinisciBarre(Armatura, b, h, c, ndxCar, Arm1)
+        DefinisciBarre(Armatura, b, h, c, nBarre, Arm1)
         ' Must hold indices 1 to NumCurv1, the strip count passed to MN_Cls.
         ReDim EleCls(100)
         ReDim MxAcc(Nalfa, Maxcurv)
@@ -330,11 +330,11 @@ Public Class PD
             ' alfa = 0, 50 is PI/2, 75 is PI and 100 is 3PI/2.
             alfa = Math.PI / 2 * (-1 + 4 * indA / Nalfa)
             ' definisco le barre nella rotazione
-            DefinisciBarreRuotate(alfa, ndxCar, Arm1)
+            DefinisciBarreRuotate(alfa, nBarre, Arm1)
             ' definisco gli elementi di calcestruzzo
             DefinisciElementiCls(alfa, b, h, NumCurv1, EleCls, Lx1)
             ' calcolo con momento nullo (solo acciaio)
-            MN_Acc(-1, 0, ndxCar, Arm1, fyd, MxAcc(indA, 0), MyAcc(indA, 0), NAcc(indA, 0))
+            MN_Acc(-1, 0, nBarre, Arm1, fyd, MxAcc(indA, 0), MyAcc(indA, 0), NAcc(indA, 0))
             ' scorro nelle curvature
             For indC = 1 To NumCurv1
                 ' First range: the top fibre (y1 = Lx1/2) is held at EpsCu and the neutral axis is
@@ -345,7 +345,7 @@ Public Class PD
                 eps = EpsCu / (Lx1 / 2 - Interc)
                 Lambda = -eps * Interc
 
-                MN_Acc(Lambda, eps, ndxCar, Arm1, fyd, MxAcc(indA, indC), MyAcc(indA, indC), NAcc(indA, indC))
+                MN_Acc(Lambda, eps, nBarre, Arm1, fyd, MxAcc(indA, indC), MyAcc(indA, indC), NAcc(indA, indC))
 
                 MN_Cls(Lambda, eps, NumCurv1, EleCls, fcd, MxCls(indA, indC), MyCls(indA, indC), NCls(indA, indC))
             Next
@@ -358,7 +358,7 @@ Public Class PD
                 Curv = EpsC2 * indC / (NumCurv2 * 1)
                 eps = EpsCu / EpsC2 * (EpsC2 - Curv) / Lx1
                 Lambda = EpsC2 - eps * Lx1 * (EpsC2 / EpsCu - 1 / 2)
-                MN_Acc(Lambda, eps, ndxCar, Arm1, fyd, MxAcc(indA, indF), MyAcc(indA, indF), NAcc(indA, indF))
+                MN_Acc(Lambda, eps, nBarre, Arm1, fyd, MxAcc(indA, indF), MyAcc(indA, indF), NAcc(indA, indF))
 
                 MN_Cls(Lambda, eps, NumCurv1, EleCls, fcd, MxCls(indA, indF), MyCls(indA, indF), NCls(indA, indF))
 
@@ -625,7 +625,7 @@ Public Class PD
     ' Definisce gli elementi di calcestruzzo in una data rotazione
     Public Sub DefinisciElementiCls(ByVal alfa As Single, ByVal b As Single, ByVal h As Single, ByVal nEleCls As Single, _
                                      ByRef EleCls() As StrisciaCls, ByRef h1 As Single)
-        Dim indMin, ind2 As Short
+        Dim indMax, ind2 As Short
         Dim ind1, i As Short
         Dim DyEleCls As Single
         Dim xP(3), yP(3) As Single
@@ -638,14 +638,14 @@ Public Class PD
         TrasformaCoordinate(alfa, b / 2, -h / 2, xP(2), yP(2))
         TrasformaCoordinate(alfa, -b / 2, -h / 2, xP(3), yP(3))
         ' determino vertice piu alto nella direzione IB
-        indMin = 0
+        indMax = 0
         For i = 1 To 3
-            If yP(i) > yP(indMin) Then indMin = i
+            If yP(i) > yP(indMax) Then indMax = i
         Next
         ' modifico l'ordine dei vertici in modo che sia la prima
         For i = 0 To 3
             ' Starting from the highest vertex keeps ySz(0) as the top of the rotated section.
-            ind1 = indMin + i
+            ind1 = indMax + i
             If ind1 > 3 Then ind1 = ind1 - 4
             xSz(i) = xP(ind1)
             ySz(i) = yP(ind1)
