@@ -26,13 +26,13 @@ Partial Class PD
         Me.SalvaToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.EsciToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ImpostazioniToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.CaricoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.CostanteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.LineareToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SezioneToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.RettangolareToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.GenericaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.DatiToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MaterialeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SezioneRettToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.CaricoEMomentiFlettentiToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ArmatureRettToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CreaFileDominiToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.InfoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -83,36 +83,36 @@ Partial Class PD
         '
         'ImpostazioniToolStripMenuItem
         '
-        Me.ImpostazioniToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CaricoToolStripMenuItem})
+        Me.ImpostazioniToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SezioneToolStripMenuItem})
         Me.ImpostazioniToolStripMenuItem.Name = "ImpostazioniToolStripMenuItem"
         Me.ImpostazioniToolStripMenuItem.Size = New System.Drawing.Size(79, 20)
         Me.ImpostazioniToolStripMenuItem.Text = "Impostazioni"
         '
-        'CaricoToolStripMenuItem
+        'SezioneToolStripMenuItem
         '
-        Me.CaricoToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CostanteToolStripMenuItem, Me.LineareToolStripMenuItem})
-        Me.CaricoToolStripMenuItem.Name = "CaricoToolStripMenuItem"
-        Me.CaricoToolStripMenuItem.Size = New System.Drawing.Size(122, 22)
-        Me.CaricoToolStripMenuItem.Text = "Sezione"
+        Me.SezioneToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RettangolareToolStripMenuItem, Me.GenericaToolStripMenuItem})
+        Me.SezioneToolStripMenuItem.Name = "SezioneToolStripMenuItem"
+        Me.SezioneToolStripMenuItem.Size = New System.Drawing.Size(122, 22)
+        Me.SezioneToolStripMenuItem.Text = "Sezione"
         '
-        'CostanteToolStripMenuItem
+        'RettangolareToolStripMenuItem
         '
-        Me.CostanteToolStripMenuItem.Checked = True
-        Me.CostanteToolStripMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.CostanteToolStripMenuItem.Name = "CostanteToolStripMenuItem"
-        Me.CostanteToolStripMenuItem.Size = New System.Drawing.Size(145, 22)
-        Me.CostanteToolStripMenuItem.Text = "rettangolare"
+        Me.RettangolareToolStripMenuItem.Checked = True
+        Me.RettangolareToolStripMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.RettangolareToolStripMenuItem.Name = "RettangolareToolStripMenuItem"
+        Me.RettangolareToolStripMenuItem.Size = New System.Drawing.Size(145, 22)
+        Me.RettangolareToolStripMenuItem.Text = "rettangolare"
         '
-        'LineareToolStripMenuItem
+        'GenericaToolStripMenuItem
         '
-        Me.LineareToolStripMenuItem.Enabled = False
-        Me.LineareToolStripMenuItem.Name = "LineareToolStripMenuItem"
-        Me.LineareToolStripMenuItem.Size = New System.Drawing.Size(145, 22)
-        Me.LineareToolStripMenuItem.Text = "generica"
+        Me.GenericaToolStripMenuItem.Enabled = False
+        Me.GenericaToolStripMenuItem.Name = "GenericaToolStripMenuItem"
+        Me.GenericaToolStripMenuItem.Size = New System.Drawing.Size(145, 22)
+        Me.GenericaToolStripMenuItem.Text = "generica"
         '
         'DatiToolStripMenuItem
         '
-        Me.DatiToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MaterialeToolStripMenuItem, Me.SezioneRettToolStripMenuItem, Me.CaricoEMomentiFlettentiToolStripMenuItem, Me.CreaFileDominiToolStripMenuItem})
+        Me.DatiToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MaterialeToolStripMenuItem, Me.SezioneRettToolStripMenuItem, Me.ArmatureRettToolStripMenuItem, Me.CreaFileDominiToolStripMenuItem})
         Me.DatiToolStripMenuItem.Name = "DatiToolStripMenuItem"
         Me.DatiToolStripMenuItem.Size = New System.Drawing.Size(38, 20)
         Me.DatiToolStripMenuItem.Text = "Dati"
@@ -129,11 +129,11 @@ Partial Class PD
         Me.SezioneRettToolStripMenuItem.Size = New System.Drawing.Size(184, 22)
         Me.SezioneRettToolStripMenuItem.Text = "Sezione calcestruzzo"
         '
-        'CaricoEMomentiFlettentiToolStripMenuItem
+        'ArmatureRettToolStripMenuItem
         '
-        Me.CaricoEMomentiFlettentiToolStripMenuItem.Name = "CaricoEMomentiFlettentiToolStripMenuItem"
-        Me.CaricoEMomentiFlettentiToolStripMenuItem.Size = New System.Drawing.Size(184, 22)
-        Me.CaricoEMomentiFlettentiToolStripMenuItem.Text = "Armature"
+        Me.ArmatureRettToolStripMenuItem.Name = "ArmatureRettToolStripMenuItem"
+        Me.ArmatureRettToolStripMenuItem.Size = New System.Drawing.Size(184, 22)
+        Me.ArmatureRettToolStripMenuItem.Text = "Armature"
         '
         'CreaFileDominiToolStripMenuItem
         '
@@ -205,15 +205,15 @@ Partial Class PD
     Friend WithEvents DatiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MaterialeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SezioneRettToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CaricoEMomentiFlettentiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ArmatureRettToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CreaFileDominiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ProgrLbl As System.Windows.Forms.Label
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents InfoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ImpostazioniToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CaricoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CostanteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents LineareToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SezioneToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RettangolareToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GenericaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents VersLbl As System.Windows.Forms.Label
 
 End Class

@@ -136,7 +136,7 @@ Public Class PD
 
     End Sub
 
-    Private Sub ArmatureRettToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CaricoEMomentiFlettentiToolStripMenuItem.Click
+    Private Sub ArmatureRettToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArmatureRettToolStripMenuItem.Click
         ArmatureRett.ShowDialog()
     End Sub
 
@@ -150,7 +150,7 @@ Public Class PD
 
     End Sub
 
-    Private Sub MomCad_FormClosing(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.FormClosing
+    Private Sub PD_FormClosing(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.FormClosing
         ' The handler takes plain EventArgs, so closing cannot be cancelled here. End stops the
         ' process at once.
         If EffettuaChiusura(False) Then End
