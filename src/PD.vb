@@ -289,7 +289,7 @@ Public Class PD
         Const NumCurv1 = 100
         Const NumCurv2 = 50
         Const Maxcurv = NumCurv1 + NumCurv2
-        Const NNx = 150
+        Const NNx = Maxcurv
 
         Dim MxCls(,) As Single
         Dim MyCls(,) As Single
@@ -310,14 +310,12 @@ Public Class PD
         b = Rett1.b
         h = Rett1.h
         c = Rett1.c
-        Dim FileD As String
-        FileD = FileDominio
         Dim nBarre, indA, indC, indF, J As Int16
         nBarre = 0
         ReDim Arm1(0)
         DefinisciBarre(Armatura, b, h, c, nBarre, Arm1)
         ' Must hold indices 1 to NumCurv1, the strip count passed to MN_Cls.
-        ReDim EleCls(100)
+        ReDim EleCls(NumCurv1)
         ReDim MxAcc(Nalfa, Maxcurv)
         ReDim NCls(Nalfa, Maxcurv)
         ReDim MyAcc(Nalfa, Maxcurv)
@@ -355,7 +353,7 @@ Public Class PD
                 ' depth below the top (3/7, y1 = Lx1/14, with the defaults), and the bottom fibre
                 ' strain equals Curv. Example: indC = 50 gives eps = 0 and a uniform strain of
                 ' EpsC2.
-                Curv = EpsC2 * indC / (NumCurv2 * 1)
+                Curv = EpsC2 * indC / NumCurv2
                 eps = EpsCu / EpsC2 * (EpsC2 - Curv) / Lx1
                 Lambda = EpsC2 - eps * Lx1 * (EpsC2 / EpsCu - 1 / 2)
                 MN_Acc(Lambda, eps, nBarre, Arm1, fyd, MxAcc(indA, indF), MyAcc(indA, indF), NAcc(indA, indF))
@@ -402,7 +400,7 @@ Public Class PD
         AggiungiRiga(Uscita, rigaD)
         ' indC is used here as an angle index (the first dimension). This holds only while
         ' NumCurv1 equals Nalfa: 25 is alfa = 0 and 75 is alfa = PI.
-        indC = NumCurv1 * 1 \ 4
+        indC = NumCurv1 \ 4
         For indF = 0 To NNx
             rigaD = NumFormat("########.###", MxAcc(indC, indF) / 1000000)
             rigaD = rigaD & NumFormat("########.###", MyAcc(indC, indF) / 1000000)

@@ -1,10 +1,7 @@
 Partial Module Utility
     Public Function NomeFileConEst(ByVal NF As String) As String
         Dim N1 As String
-        Dim L As Short
-        Dim n As Short
         N1 = RevStringa(NF)
-        L = Len(NF)
         Dim P As Short
         ' Position of the last backslash counted from the end, e.g. "C:\dir\a.txt" gives 6, so
         ' Right returns "a.txt".
@@ -20,10 +17,7 @@ Partial Module Utility
 
     Public Function NomeFileSenzaEst(ByVal NF As String) As String
         Dim N1 As String
-        Dim L As Short
-        Dim n As Short
         N1 = NomeFileConEst(NF)
-        L = Len(N1)
         Dim P As Short
         ' First dot, so "a.b.txt" gives "a"; a name starting with a dot returns an empty string.
         P = InStr(N1, ".")
@@ -81,7 +75,6 @@ Partial Module Utility
             ' the grid holds fewer.
             DGV.Rows.RemoveAt(0)
         Next
-        Exit Sub
     End Sub
 
 End Module
